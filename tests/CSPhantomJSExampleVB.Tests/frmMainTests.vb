@@ -33,6 +33,15 @@ Public Class frmMainTests
         Return New Uri(file).AbsoluteUri
     End Function
 
+    ' Captures the test page in the picked format through the named button; returns the preview.
+    Private Shared Function CaptureWith(form As Form, format As String, button As String) As PictureBox
+        form.Controls("txtURL").Text = Page()
+        form.Controls("cboImageFormat").Text = format
+        Click(form, button)
+        PumpUntil(Function() PreviewOf(form).Image IsNot Nothing, 60)
+        Return PreviewOf(form)
+    End Function
+
     ' The files that the form names from Application.StartupPath & "\".
     Private Shared Function CapturedFiles() As String()
         Dim prefix = Application.StartupPath & "\"
@@ -50,11 +59,7 @@ Public Class frmMainTests
     <Fact>
     Public Sub CaptureWritesThePickedFormatAndShowsIt()
         Using form = Open()
-            form.Controls("txtURL").Text = Page()
-            form.Controls("cboImageFormat").Text = "gif"
-            Click(form, "cmdCapture")
-            PumpUntil(Function() PreviewOf(form).Image IsNot Nothing, 60)
-            Assert.Equal(Imaging.ImageFormat.Gif, PreviewOf(form).Image.RawFormat)
+            Assert.Equal(Imaging.ImageFormat.Gif, CaptureWith(form, "gif", "cmdCapture").Image.RawFormat)
             Assert.Equal(3, CType(form.Controls("progressBar1"), ProgressBar).Value)
             Assert.Contains("Done", form.Controls("txtResults").Text)
             Assert.Equal("Ready.", form.Controls("lblState").Text)
@@ -65,11 +70,7 @@ Public Class frmMainTests
     <Fact>
     Public Sub CaptureAsyncWritesPng()
         Using form = Open()
-            form.Controls("txtURL").Text = Page()
-            form.Controls("cboImageFormat").Text = "bmp"
-            Click(form, "cmdCaptureAsync")
-            PumpUntil(Function() PreviewOf(form).Image IsNot Nothing, 60)
-            Assert.Equal(Imaging.ImageFormat.Png, PreviewOf(form).Image.RawFormat)
+            Assert.Equal(Imaging.ImageFormat.Png, CaptureWith(form, "bmp", "cmdCaptureAsync").Image.RawFormat)
             Assert.True(form.Controls("cmdCapture").Enabled)
         End Using
     End Sub

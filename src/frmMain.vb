@@ -33,7 +33,7 @@ Public Class frmMain
         AddHandler _WebpageCapture.OperationOutput, Sub(o, s)
                                                         Debug.WriteLine(s)
                                                         lblState.Text = "Capturing..."
-                                                        txtResults.Text = txtResults.Text & vbNewLine & s
+                                                        txtResults.Text = txtResults.Text & vbNewLine
                                                         txtResults.Select(txtResults.TextLength + 1, 0)
                                                         txtResults.SelectedText = s
                                                         progressBar1.Value = 2

@@ -61,7 +61,10 @@ Public Class frmMainTests
         Using form = Open()
             Assert.Equal(Imaging.ImageFormat.Gif, CaptureWith(form, "gif", "cmdCapture").Image.RawFormat)
             Assert.Equal(3, CType(form.Controls("progressBar1"), ProgressBar).Value)
-            Assert.Contains("Done", form.Controls("txtResults").Text)
+            ' Each output line shows once, so the renderer's last line "Done" stands there once.
+            Dim results = form.Controls("txtResults").Text
+            Assert.Contains("Done", results)
+            Assert.Equal(results.IndexOf("Done"), results.LastIndexOf("Done"))
             Assert.Equal("Ready.", form.Controls("lblState").Text)
             Assert.True(form.Controls("cmdOpenImage").Enabled)
         End Using

@@ -15,6 +15,9 @@ Public Class frmMain
 
         ' Each click makes a new instance with fresh handlers, and Cancel reaches only this latest
         ' one.
+        If _WebpageCapture IsNot Nothing Then
+            _WebpageCapture.Dispose()
+        End If
         _WebpageCapture = New CSPhantomJS.CSPhantomJS("UserName", "RegKey", "")
         _WebpageCapture.DestinationFormat = CSPhantomJS.DestinationFormat.Static_Image
         _WebpageCapture.ImageFormat = "1920px"
@@ -46,6 +49,9 @@ Public Class frmMain
                                                         ' Image.FromFile keeps the file open while the image
                                                         ' lives, so the capture file stays locked until
                                                         ' picPreview.Image is replaced or disposed.
+                                                        If picPreview.Image IsNot Nothing Then
+                                                            picPreview.Image.Dispose()
+                                                        End If
                                                         picPreview.Image = Bitmap.FromFile(_FileName)
                                                         picPreview.SizeMode = PictureBoxSizeMode.StretchImage
                                                         picPreview.Refresh()
@@ -116,6 +122,9 @@ Public Class frmMain
             lblState.Text = "Ready."
             EnaDisButtons(True)
 
+            If picPreview.Image IsNot Nothing Then
+                picPreview.Image.Dispose()
+            End If
             picPreview.Image = Bitmap.FromFile(_FileName)
             picPreview.SizeMode = PictureBoxSizeMode.StretchImage
             picPreview.Refresh()

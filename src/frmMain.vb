@@ -103,11 +103,9 @@ Public Class frmMain
     Private Async Sub cmdCaptureAsync_Click(sender As Object, e As EventArgs) Handles cmdCaptureAsync.Click
 
 
-        Dim CapURL As String = ""
-
         ' This instance is never stored in _WebpageCapture, so Cancel cannot abort it; Using
         ' disposes it after the preview loads.
-        Using ObjAWebpageCapture As New CSPhantomJS.CSPhantomJS("UserName", "RegKey", CapURL)
+        Using ObjAWebpageCapture As New CSPhantomJS.CSPhantomJS("UserName", "RegKey", "")
             ' The async path always writes PNG, whatever cboImageFormat shows.
             _FileName = Application.StartupPath & "\" & DateTime.Now.ToString("yyyy-MM-dd-HH-mm-ss") & ".png"
 
